@@ -1,0 +1,1 @@
+<%@ Page Inherits="Stubs_SignIn" %>
