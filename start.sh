@@ -37,5 +37,5 @@ http {
 EOF
 fastcgi-mono-server4 --applications=/:"$site" --socket=tcp:127.0.0.1:"$FASTCGI_PORT" &
 nginx -p "$tmp" -e "$tmp/error.log" -c "$tmp/nginx.conf" &
-echo "Serving http://127.0.0.1:$PORT/SM/Default.aspx"
+echo "Serving http://127.0.0.1:$PORT/ (sign in through /stubs/SignIn.aspx, as the README shows)"
 wait -n
