@@ -42,8 +42,7 @@ Public Class sm_smhome_master
      System.Web.UI.TemplateContainer(GetType(System.Web.UI.MasterPage))>  _
     Public Overridable Property Template_Masterhead() As ITemplate
         Get
-            Dim temp As ITemplate = __Template_Masterhead
-            Return temp
+            Return __Template_Masterhead
         End Get
         Set(ByVal value As ITemplate)
             __Template_Masterhead = value
@@ -54,8 +53,7 @@ Public Class sm_smhome_master
      System.Web.UI.TemplateContainer(GetType(System.Web.UI.MasterPage))>  _
     Public Overridable Property Template_DoctorContentPlaceHolder() As ITemplate
         Get
-            Dim temp As ITemplate = __Template_DoctorContentPlaceHolder
-            Return temp
+            Return __Template_DoctorContentPlaceHolder
         End Get
         Set(ByVal value As ITemplate)
             __Template_DoctorContentPlaceHolder = value

@@ -15,10 +15,9 @@ Friend Class FastObjectFactory_app_web_smhome_master_41c8e7d
     ''' <summary>
     ''' Fast creation of ASP.sm_smhome_master
     ''' </summary>
-    Public Shared Function Create_ASP_sm_smhome_master() As [Object]
+    Public Shared Function Create_ASP_sm_smhome_master() As Object
         ' Creates the master directly with New, so no reflection is needed per request.
-        Dim result As [Object] = New ASP.sm_smhome_master()
-        Return result
+        Return New ASP.sm_smhome_master()
     End Function
 End Class
 End Namespace
