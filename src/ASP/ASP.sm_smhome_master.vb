@@ -245,17 +245,13 @@ Public Class sm_smhome_master
         __ctrl.ID = "DivTopMenu"
         Dim __parser As IParserAccessor = __ctrl
         __parser.AddParsedSubObject(New LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "            <ul>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                "))
-        Dim __ctrl2 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlliDashBoard()
-        __parser.AddParsedSubObject(__ctrl2)
+        __parser.AddParsedSubObject(__BuildControlliDashBoard())
         __parser.AddParsedSubObject(New LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "               "))
-        Dim __ctrl3 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlliLeadList()
-        __parser.AddParsedSubObject(__ctrl3)
+        __parser.AddParsedSubObject(__BuildControlliLeadList())
         __parser.AddParsedSubObject(New LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                "))
-        Dim __ctrl4 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlliSaleList()
-        __parser.AddParsedSubObject(__ctrl4)
+        __parser.AddParsedSubObject(__BuildControlliSaleList())
         __parser.AddParsedSubObject(New LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                "))
-        Dim __ctrl5 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlliLeadPtList()
-        __parser.AddParsedSubObject(__ctrl5)
+        __parser.AddParsedSubObject(__BuildControlliLeadPtList())
         __parser.AddParsedSubObject(New LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "            </ul>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "        "))
         Return __ctrl
 
@@ -330,16 +326,11 @@ Public Class sm_smhome_master
     ''' </summary>
     Private Sub __BuildControl__control2(ByVal __ctrl As System.Web.UI.Control)
         Dim __parser As IParserAccessor = __ctrl
-        Dim __ctrl2 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControldivHomeMenu()
-        __parser.AddParsedSubObject(__ctrl2)
-        Dim __ctrl3 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControlhdnIpPageFirstTimeLoad()
-        __parser.AddParsedSubObject(__ctrl3)
-        Dim __ctrl4 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControlhdnDocSelAll()
-        __parser.AddParsedSubObject(__ctrl4)
-        Dim __ctrl5 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControlhdnRefStatus()
-        __parser.AddParsedSubObject(__ctrl5)
-        Dim __ctrl6 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControldivReportMenuSelector()
-        __parser.AddParsedSubObject(__ctrl6)
+        __parser.AddParsedSubObject(__BuildControldivHomeMenu())
+        __parser.AddParsedSubObject(__BuildControlhdnIpPageFirstTimeLoad())
+        __parser.AddParsedSubObject(__BuildControlhdnDocSelAll())
+        __parser.AddParsedSubObject(__BuildControlhdnRefStatus())
+        __parser.AddParsedSubObject(__BuildControldivReportMenuSelector())
         __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf __Render__control2))
 
     End Sub
